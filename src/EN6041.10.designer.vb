@@ -1,0 +1,53 @@
+Partial Class EN6041
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label98 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_Input_18 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Input_19 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Input_20 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Input_21 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Input_32 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Input_22 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Input_31 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Input_23 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Input_30 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Input_24 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Input_29 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Input_25 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Input_28 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label97 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_Input_27 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_Input_26 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents Label147 As System.Windows.Forms.Label
+    Friend WithEvents Label175 As System.Windows.Forms.Label
+    Friend WithEvents Panel_Output As System.Windows.Forms.Panel
+    Friend WithEvents Label_Output As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_Output_01 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label114 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_Output_11 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Output_10 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label115 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_Output_12 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Output_09 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label116 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_Output_13 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Output_08 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label117 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_Output_14 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Output_07 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label118 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_Output_15 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Output_06 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Output_16 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Output_05 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label119 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_Output_04 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Output_17 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Output_03 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label130 As System.Windows.Forms.Label
+End Class

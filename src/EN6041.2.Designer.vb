@@ -1,0 +1,53 @@
+Partial Class EN6041
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_Weld1_Heat As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_Weld1_Current As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_Slope_Time As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_PV_Pressure As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_Weld2_Current As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_Weld2_High As System.Windows.Forms.NumericUpDown
+    Friend WithEvents RadioButton_Weld2_PW As System.Windows.Forms.RadioButton
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton_Weld2_CC As System.Windows.Forms.RadioButton
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_PV_Trigger As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_Schedule_Number As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_Event_Schedule As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_Event_Delay0 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ComboBox_Event_Interval0 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Event_State0 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Event_Channel0 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Event_Channel1 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Event_Channel3 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Event_Channel2 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Event_State3 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Event_State2 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Event_State1 As System.Windows.Forms.ComboBox
+    Friend WithEvents NumericUpDown_Event_Delay3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_Event_Delay2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_Event_Delay1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ComboBox_Event_Interval3 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Event_Interval2 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Event_Interval1 As System.Windows.Forms.ComboBox
+    Friend WithEvents TabPage_IO_Map As System.Windows.Forms.TabPage
+End Class

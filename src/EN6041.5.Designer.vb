@@ -1,0 +1,56 @@
+Partial Class EN6041
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton_Reset_Error As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_Save As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_Upload As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_Download As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_Reset_Counter As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_Reset_Stepper As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_Open As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_Reset_Sequencer As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabPage_Error_Log As System.Windows.Forms.TabPage
+    Friend WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents RectangleShape1 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents CheckBox_PW1_Monitor As System.Windows.Forms.CheckBox
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents Label167 As System.Windows.Forms.Label
+    Friend WithEvents Label163 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_W1_PW_Low As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_W1_PW_High As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label169 As System.Windows.Forms.Label
+    Friend WithEvents RectangleShape2 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents RectangleShape3 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents CheckBox_PW2_Monitor As System.Windows.Forms.CheckBox
+    Friend WithEvents Label172 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_W2_PW_Low As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_W2_PW_High As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label171 As System.Windows.Forms.Label
+    Friend WithEvents Label170 As System.Windows.Forms.Label
+    Friend WithEvents Label173 As System.Windows.Forms.Label
+    Friend WithEvents Button_Stepper_Preset As System.Windows.Forms.Button
+    Friend WithEvents NumericUpDown_Use_Schedule As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_Use_Schedule As System.Windows.Forms.Label
+    Friend WithEvents DataGridView_Sequencer As System.Windows.Forms.DataGridView
+    Friend WithEvents Chart_Stepper As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Label152 As System.Windows.Forms.Label
+    Friend WithEvents SetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CommunicationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton_Machine As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TabPage_Hardware As System.Windows.Forms.TabPage
+    Friend WithEvents ProgressBar_AC_Voltage As System.Windows.Forms.ProgressBar
+    Friend WithEvents ProgressBar_Analog_In2 As System.Windows.Forms.ProgressBar
+    Friend WithEvents ProgressBar_Analog_In1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents GroupBox_Analog_Input As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox_Input_Status As System.Windows.Forms.GroupBox
+    Friend WithEvents ShapeContainer6 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents OvalShape_HW_In09 As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents OvalShape_HW_In02 As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents OvalShape_HW_In04 As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents OvalShape_HW_In03 As Microsoft.VisualBasic.PowerPacks.OvalShape
+End Class
