@@ -225,5 +225,49 @@ Partial Public Class EN6041
         Save_Stepper_NumericUpDown(NumericUpDown_Stepper_Heat6, Stepper_Data(16), 1)
         Refresh_Stepper_Array()
     End Sub
+    ''' <summary>
+    ''' Stepper_Data layout as Load_Stepper_Page gives it: 0-9 counts, 10-19 heat, 20-29 current
+    ''' (in hundredths), 30-39 force (100 above what is shown), 40 control mode, 41 done count and
+    ''' 42 prewarm count.
+    ''' </summary>
+    Friend Stepper_Data(42) As Integer
+    ''' <summary>
+    ''' (min, max) for positions 0 count, 1 heat, 2 current, 3 force, 4 control mode, 5 unused and
+    ''' 6 prewarm count, on the stored scale.
+    ''' </summary>
+    Friend Stp_Max_Min() As Integer = {0, 9999, 0, 99, 0, 5000, 100, 1099, 0, 2, 0, 0, 0, 99}
+    ''' <summary>
+    ''' True when Input_Data lies outside the (min, max) pair of Data_Position in Stp_Max_Min.
+    ''' </summary>
+    Public Function Check_Stepper_Invalid(ByVal Input_Data As Integer, ByVal Data_Position As Integer) As Boolean
+        Return Input_Data < Stp_Max_Min(Data_Position * 2) Or Input_Data > Stp_Max_Min(Data_Position * 2 + 1)
+    End Function
+    ''' <summary>
+    ''' The table's steps follow Stepper_Data: a step is in use while every step before it has a
+    ''' count above 0. The count, heat, current and force inputs of a step in use are enabled, those
+    ''' of the other steps disabled.
+    ''' </summary>
+    Public Sub Refresh_Stepper_Array()
+        Dim Step_Inputs(,) As NumericUpDown = {
+            {NumericUpDown_Stepper_Count0, NumericUpDown_Stepper_Heat0, NumericUpDown_Stepper_Current0, NumericUpDown_Stepper_Force0},
+            {NumericUpDown_Stepper_Count1, NumericUpDown_Stepper_Heat1, NumericUpDown_Stepper_Current1, NumericUpDown_Stepper_Force1},
+            {NumericUpDown_Stepper_Count2, NumericUpDown_Stepper_Heat2, NumericUpDown_Stepper_Current2, NumericUpDown_Stepper_Force2},
+            {NumericUpDown_Stepper_Count3, NumericUpDown_Stepper_Heat3, NumericUpDown_Stepper_Current3, NumericUpDown_Stepper_Force3},
+            {NumericUpDown_Stepper_Count4, NumericUpDown_Stepper_Heat4, NumericUpDown_Stepper_Current4, NumericUpDown_Stepper_Force4},
+            {NumericUpDown_Stepper_Count5, NumericUpDown_Stepper_Heat5, NumericUpDown_Stepper_Current5, NumericUpDown_Stepper_Force5},
+            {NumericUpDown_Stepper_Count6, NumericUpDown_Stepper_Heat6, NumericUpDown_Stepper_Current6, NumericUpDown_Stepper_Force6},
+            {NumericUpDown_Stepper_Count7, NumericUpDown_Stepper_Heat7, NumericUpDown_Stepper_Current7, NumericUpDown_Stepper_Force7},
+            {NumericUpDown_Stepper_Count8, NumericUpDown_Stepper_Heat8, NumericUpDown_Stepper_Current8, NumericUpDown_Stepper_Force8},
+            {NumericUpDown_Stepper_Count9, NumericUpDown_Stepper_Heat9, NumericUpDown_Stepper_Current9, NumericUpDown_Stepper_Force9}}
+        Dim In_Use As Boolean = True
+        Dim Count_i, Count_j As Integer
+
+        For Count_i = 0 To 9
+            For Count_j = 0 To 3
+                Step_Inputs(Count_i, Count_j).Enabled = In_Use
+            Next
+            In_Use = In_Use And Stepper_Data(Count_i) > 0
+        Next
+    End Sub
 #End Region
 End Class

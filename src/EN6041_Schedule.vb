@@ -503,9 +503,108 @@ Partial Public Class EN6041
         End If
     End Sub
 
+    ' --------------------------------------------------------------------------------
+    '	Schedule data
+    ' --------------------------------------------------------------------------------
+    ''' <summary>
+    ''' Schedule_data layout, for schedules 0-99: word 0 squeeze; 1 valves 1-8 in bits 0-7; 2 PV
+    ''' pressure; 3 PV trigger; 4/5 PV high/low; 6-21 the weld sequence (weld 1 time, heat,
+    ''' current, high, low; cool 1; slope; weld 2 time, heat, current, high, low; cool 2; hold; off;
+    ''' impulse); 22 flags; 23 cycle mode; 24-27 PW 1 high/low, PW 2 high/low; 28 current offset;
+    ''' 29 force pre-limit; 30 contactor; 31/32 current 1/2 pre-limit. Forces are stored 100 above
+    ''' what is shown, as the stepper stores them, and currents in hundredths.
+    ''' </summary>
+    Friend Schedule_data(99, 32) As Integer
+    Friend Schedule_Number As Integer
+    ''' <summary>
+    ''' (min, max) of each schedule word on the stored scale: entry Word * 2 is the minimum and
+    ''' Word * 2 + 1 the maximum. The offset (word 28) is checked signed.
+    ''' </summary>
+    Friend Sch_Max_Min() As Integer = {0, 99, 0, 255, 100, 1099, 100, 1099, 100, 1099, 100, 1099,
+        0, 99, 0, 99, 0, 5000, 0, 5000, 0, 5000, 0, 99, 0, 99,
+        0, 99, 0, 99, 0, 5000, 0, 5000, 0, 5000, 0, 99, 0, 99, 0, 99, 0, 9,
+        0, &HFFF, 0, 3, 0, 99, 0, 99, 0, 99, 0, 99, -20, 20, 100, 1099, 0, 3, 0, 5000, 0, 5000}
+
+    ''' <summary>
+    ''' True when Input_Data lies outside the (min, max) pair of schedule word Data_Position.
+    ''' </summary>
+    Public Function Check_Schedule_Invalid(ByVal Input_Data As Integer, ByVal Data_Position As Integer) As Boolean
+        Return Input_Data < Sch_Max_Min(Data_Position * 2) Or Input_Data > Sch_Max_Min(Data_Position * 2 + 1)
+    End Function
+
+    Public Sub Save_Schedule_NumericUpDown(ByRef Interface_Object As Object, ByRef Input_Data As Integer, ByVal Data_Position As Integer)
+        If Check_Schedule_Invalid(Interface_Object.Value, Data_Position) = False Then
+            Input_Data = Interface_Object.Value
+            Interface_Object.ForeColor = Color.Black
+        Else
+            Interface_Object.ForeColor = Color.Red
+        End If
+    End Sub
+    Public Sub Save_Schedule_Force(ByRef Interface_Object As Object, ByRef Input_Data As Integer, ByVal Data_Position As Integer)
+        ' Force is checked and stored 100 above what is shown.
+        If Check_Schedule_Invalid(Interface_Object.Value + 100, Data_Position) = False Then
+            Input_Data = Interface_Object.Value + 100
+            Interface_Object.ForeColor = Color.Black
+        Else
+            Interface_Object.ForeColor = Color.Red
+        End If
+    End Sub
+    Public Sub Save_Schedule_ComboBox(ByRef Interface_Object As Object, ByRef Input_Data As Integer, ByVal Data_Position As Integer)
+        If Check_Schedule_Invalid(Interface_Object.SelectedIndex, Data_Position) = False Then
+            Input_Data = Interface_Object.SelectedIndex
+            Interface_Object.ForeColor = Color.Black
+        Else
+            Interface_Object.ForeColor = Color.Red
+        End If
+    End Sub
+    Public Sub Save_Schedule_Current(ByRef Interface_Object As Object, ByRef Input_Data As Integer, ByVal Data_Position As Integer)
+        ' Current is checked and stored in hundredths.
+        If Check_Schedule_Invalid(Interface_Object.Value * 100, Data_Position) = False Then
+            Input_Data = Interface_Object.Value * 100
+            Interface_Object.ForeColor = Color.Black
+        Else
+            Interface_Object.ForeColor = Color.Red
+        End If
+    End Sub
+    Public Sub Save_Schedule_Offset(ByRef Interface_Object As Object, ByRef Input_Data As Integer, ByVal Data_Position As Integer)
+        ' The offset is checked signed and stored as a 16-bit word, a negative offset as its two's
+        ' complement: -5 is stored as &HFFFB.
+        If Check_Schedule_Invalid(Interface_Object.Value, Data_Position) = False Then
+            Input_Data = Interface_Object.Value And &HFFFF
+            Interface_Object.ForeColor = Color.Black
+        Else
+            Interface_Object.ForeColor = Color.Red
+        End If
+    End Sub
+
+    ' --------------------------------------------------------------------------------
+    '	IPS calibration display
+    ' --------------------------------------------------------------------------------
+    Public Sub IPSC_Set_Display()
+        ' The IPS calibration inputs (GroupBox11) are only for a schedule whose force monitor,
+        ' bit &H10 of word 22, is on.
+        GroupBox11.Enabled = (Schedule_data(Schedule_Number, 22) And &H10) <> 0
+    End Sub
+
 ' --------------------------------------------------------------------------------------------------------------------------------------------------
 ' *** Input Event ***
 ' --------------------------------------------------------------------------------------------------------------------------------------------------
+    ''' <summary>
+    ''' Event_Data layout, for schedules 0-99: events 0-3 of four words each, word Event * 4 the
+    ''' interval, + 1 the state, + 2 the channel and + 3 the delay.
+    ''' </summary>
+    Friend Event_Data(99, 15) As Integer
+    ''' <summary>
+    ''' (min, max) for positions 0 interval, 1 state, 2 channel and 3 delay.
+    ''' </summary>
+    Friend Evt_Max_Min() As Integer = {0, 7, 0, 1, 0, 3, 0, 99}
+    ''' <summary>
+    ''' True when Input_Data lies outside the (min, max) pair of Event_Position in Evt_Max_Min.
+    ''' </summary>
+    Public Function Check_Event_Invalid(ByVal Input_Data As Integer, ByVal Event_Position As Integer) As Boolean
+        Return Input_Data < Evt_Max_Min(Event_Position * 2) Or Input_Data > Evt_Max_Min(Event_Position * 2 + 1)
+    End Function
+
     Public Sub Load_Event_NumericUpDown(ByRef Event_Object As Object, Input_Data As Integer, Event_Position As Integer)
         ' Event_Object is late-bound, so Value and ForeColor are looked up at run time. Any
         ' control passed in must have both members.

@@ -1,0 +1,4 @@
+Public Class Dialog_Reset_Counter
+    Inherits System.Windows.Forms.Form
+
+End Class

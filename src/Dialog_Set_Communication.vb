@@ -1,0 +1,4 @@
+Public Class Dialog_Set_Communication
+    Inherits System.Windows.Forms.Form
+
+End Class

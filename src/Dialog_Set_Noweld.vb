@@ -1,0 +1,4 @@
+Public Class Dialog_Set_Noweld
+    Inherits System.Windows.Forms.Form
+
+End Class

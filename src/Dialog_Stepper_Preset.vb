@@ -1,0 +1,4 @@
+Public Class Dialog_Stepper_Preset
+    Inherits System.Windows.Forms.Form
+
+End Class

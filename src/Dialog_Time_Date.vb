@@ -1,0 +1,4 @@
+Public Class Dialog_Time_Date
+    Inherits System.Windows.Forms.Form
+
+End Class

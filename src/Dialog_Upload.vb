@@ -1,0 +1,4 @@
+Public Class Dialog_Upload
+    Inherits System.Windows.Forms.Form
+
+End Class
