@@ -19,5 +19,105 @@ Partial Class EN6041
         TabPage_Calibration = New TabPage("Calibration")
         TabControl1.TabPages.AddRange({TabPage_Schedule, TabPage_Event, TabPage_Counter, TabPage_Stepper, TabPage_Config, TabPage_IO_Map, TabPage_Calibration})
         Controls.Add(TabControl1)
+
+        'Schedule
+        NumericUpDown_Schedule_Number = Place(Of NumericUpDown)(TabPage_Schedule, "Schedule", 0, 0, Maximum:=99)
+        NumericUpDown_Squeeze_Time = Place(Of NumericUpDown)(TabPage_Schedule, "Squeeze (cycles)", 0, 1)
+        NumericUpDown_Weld1_Time = Place(Of NumericUpDown)(TabPage_Schedule, "Weld 1 (cycles)", 0, 2)
+        NumericUpDown_Weld1_Heat = Place(Of NumericUpDown)(TabPage_Schedule, "Weld 1 heat (%)", 0, 3)
+        NumericUpDown_Weld1_Current = Place(Of NumericUpDown)(TabPage_Schedule, "Weld 1 current (kA)", 0, 4, Places:=2)
+        NumericUpDown_Cool1_Time = Place(Of NumericUpDown)(TabPage_Schedule, "Cool 1 (cycles)", 0, 5)
+        NumericUpDown_Slope_Time = Place(Of NumericUpDown)(TabPage_Schedule, "Slope (cycles)", 0, 6)
+        NumericUpDown_Weld2_time = Place(Of NumericUpDown)(TabPage_Schedule, "Weld 2 (cycles)", 0, 7)
+        NumericUpDown_Weld2_Heat = Place(Of NumericUpDown)(TabPage_Schedule, "Weld 2 heat (%)", 0, 8)
+        NumericUpDown_Weld2_Current = Place(Of NumericUpDown)(TabPage_Schedule, "Weld 2 current (kA)", 0, 9, Places:=2)
+        NumericUpDown_Cool2_Time = Place(Of NumericUpDown)(TabPage_Schedule, "Cool 2 (cycles)", 0, 10)
+        NumericUpDown_Hold_Time = Place(Of NumericUpDown)(TabPage_Schedule, "Hold (cycles)", 0, 11)
+        NumericUpDown_Off_Time = Place(Of NumericUpDown)(TabPage_Schedule, "Off (cycles)", 0, 12)
+        NumericUpDown_Impulse = Place(Of NumericUpDown)(TabPage_Schedule, "Impulses", 0, 13)
+        ComboBox_Cycle_Mode = Place(Of ComboBox)(TabPage_Schedule, "Cycle mode", 0, 14, Items:="Single|Repeat|Chained|Successive")
+        NumericUpDown_Current_Offset = Place(Of NumericUpDown)(TabPage_Schedule, "Current offset", 0, 15, Minimum:=-100)
+        CheckBox_Current_Offset_All = Place(Of CheckBox)(TabPage_Schedule, "Offset for all schedules", 0, 16)
+        NumericUpDown_Contactor_Number = Place(Of NumericUpDown)(TabPage_Schedule, "Contactor", 0, 17)
+        GroupBox1 = Place(Of GroupBox)(TabPage_Schedule, "Weld 1", 1, 0)
+        RadioButton_Weld1_PW = Place(Of RadioButton)(GroupBox1, "PW (heat)", 0, 0)
+        RadioButton_Weld1_CC = Place(Of RadioButton)(GroupBox1, "CC (current)", 0, 1)
+        GroupBox2 = Place(Of GroupBox)(TabPage_Schedule, "Weld 2", 1, 4)
+        RadioButton_Weld2_PW = Place(Of RadioButton)(GroupBox2, "PW (heat)", 0, 0)
+        RadioButton_Weld2_CC = Place(Of RadioButton)(GroupBox2, "CC (current)", 0, 1)
+        CheckBox_Current1_Monitor = Place(Of CheckBox)(TabPage_Schedule, "Current 1 monitor", 1, 8)
+        NumericUpDown_Weld1_High = Place(Of NumericUpDown)(TabPage_Schedule, "Current 1 high (kA)", 1, 9, Places:=2)
+        NumericUpDown_Weld1_Low = Place(Of NumericUpDown)(TabPage_Schedule, "Current 1 low (kA)", 1, 10, Places:=2)
+        CheckBox_Current1_Pre_Limit = Place(Of CheckBox)(TabPage_Schedule, "Current 1 pre-limit", 1, 11)
+        NumericUpDown_Current1_Pre_Limit = Place(Of NumericUpDown)(TabPage_Schedule, "Pre-limit 1 (kA)", 1, 12, Places:=2)
+        CheckBox_Weld2_Monitor = Place(Of CheckBox)(TabPage_Schedule, "Current 2 monitor", 1, 13)
+        NumericUpDown_Weld2_High = Place(Of NumericUpDown)(TabPage_Schedule, "Current 2 high (kA)", 1, 14, Places:=2)
+        NumericUpDown_Weld2_Low = Place(Of NumericUpDown)(TabPage_Schedule, "Current 2 low (kA)", 1, 15, Places:=2)
+        CheckBox_Current2_Pre_Limit = Place(Of CheckBox)(TabPage_Schedule, "Current 2 pre-limit", 1, 16)
+        NumericUpDown_Current2_Pre_Limit = Place(Of NumericUpDown)(TabPage_Schedule, "Pre-limit 2 (kA)", 1, 17, Places:=2)
+        CheckBox_PW1_Monitor = Place(Of CheckBox)(TabPage_Schedule, "PW 1 monitor", 2, 0)
+        NumericUpDown_W1_PW_High = Place(Of NumericUpDown)(TabPage_Schedule, "PW 1 high", 2, 1)
+        NumericUpDown_W1_PW_Low = Place(Of NumericUpDown)(TabPage_Schedule, "PW 1 low", 2, 2)
+        CheckBox_PW2_Monitor = Place(Of CheckBox)(TabPage_Schedule, "PW 2 monitor", 2, 3)
+        NumericUpDown_W2_PW_High = Place(Of NumericUpDown)(TabPage_Schedule, "PW 2 high", 2, 4)
+        NumericUpDown_W2_PW_Low = Place(Of NumericUpDown)(TabPage_Schedule, "PW 2 low", 2, 5)
+        CheckBox_Force_Monitor = Place(Of CheckBox)(TabPage_Schedule, "Force monitor", 2, 6)
+        NumericUpDown_PV_High = Place(Of NumericUpDown)(TabPage_Schedule, "Force high", 2, 7, Maximum:=1000)
+        NumericUpDown_PV_Low = Place(Of NumericUpDown)(TabPage_Schedule, "Force low", 2, 8, Maximum:=1000)
+        CheckBox_Force_Pre_Limit = Place(Of CheckBox)(TabPage_Schedule, "Force pre-limit", 2, 9)
+        NumericUpDown_Force_Pre_Limit = Place(Of NumericUpDown)(TabPage_Schedule, "Pre-limit force", 2, 10, Maximum:=1000)
+        NumericUpDown_PV_Pressure = Place(Of NumericUpDown)(TabPage_Schedule, "PV pressure (force)", 2, 11, Maximum:=1000)
+        ComboBox_Psense = Place(Of ComboBox)(TabPage_Schedule, "PSense", 2, 12, Items:="Off|Switch|Sensor|Switch and sensor")
+        NumericUpDown_PV_Trigger = Place(Of NumericUpDown)(TabPage_Schedule, "PV trigger (force)", 2, 13, Maximum:=1000)
+        CheckBox_Valve1 = Place(Of CheckBox)(TabPage_Schedule, "Valve 1", 3, 0)
+        CheckBox_Valve2 = Place(Of CheckBox)(TabPage_Schedule, "Valve 2", 3, 1)
+        CheckBox_Valve3 = Place(Of CheckBox)(TabPage_Schedule, "Valve 3", 3, 2)
+        CheckBox_Valve4 = Place(Of CheckBox)(TabPage_Schedule, "Valve 4", 3, 3)
+        CheckBox_Valve5 = Place(Of CheckBox)(TabPage_Schedule, "Valve 5", 3, 4)
+        CheckBox_Valve6 = Place(Of CheckBox)(TabPage_Schedule, "Valve 6", 3, 5)
+        CheckBox_Valve7 = Place(Of CheckBox)(TabPage_Schedule, "Valve 7", 3, 6)
+        CheckBox_valve8 = Place(Of CheckBox)(TabPage_Schedule, "Valve 8", 3, 7)
+
+        'Calibration
+        GroupBox11 = Place(Of GroupBox)(TabPage_Calibration, "IPS calibration", 1, 0)
+        GroupBox11.Size = New Size(250, 130)
+        NumericUpDown_IPS_PT1_Force = Place(Of NumericUpDown)(GroupBox11, "Point 1 force", 0, 0)
+        NumericUpDown_IPS_PT1_Current = Place(Of NumericUpDown)(GroupBox11, "Point 1 current (kA)", 0, 1, Places:=2)
+        NumericUpDown_IPS_PT2_Force = Place(Of NumericUpDown)(GroupBox11, "Point 2 force", 0, 2)
+        NumericUpDown_IPS_PT2_Current = Place(Of NumericUpDown)(GroupBox11, "Point 2 current (kA)", 0, 3, Places:=2)
     End Sub
+
+    ''' <summary>
+    ''' Puts a new control on Page at place (Column, Row) of a grid and returns it. A check box,
+    ''' radio button or group box shows Caption itself; any other control gets a label with Caption
+    ''' on its left. A NumericUpDown takes the range Minimum to Maximum with Places decimals, a
+    ''' ComboBox the items in Items, split at "|".
+    ''' </summary>
+    Private Function Place(Of T As {Control, New})(ByVal Page As Control, ByVal Caption As String, ByVal Column As Integer, ByVal Row As Integer,
+                                                   Optional ByVal Maximum As Integer = 100, Optional ByVal Places As Integer = 0,
+                                                   Optional ByVal Items As String = "", Optional ByVal Minimum As Integer = 0) As T
+        Dim Item As New T
+        Dim Item_Object As Object = Item
+        Dim Left As Integer = Column * 250 + 8
+
+        If TypeOf Item_Object Is ButtonBase Or TypeOf Item_Object Is GroupBox Then
+            Item.Text = Caption
+            Item.Width = 230
+        Else
+            Page.Controls.Add(New Label With {.Text = Caption, .AutoSize = True, .Location = New Point(Left, Row * 26 + 21)})
+            Left = Left + 130
+            Item.Width = 100
+        End If
+        Item.Location = New Point(Left, Row * 26 + 18)
+        If TypeOf Item_Object Is NumericUpDown Then
+            Item_Object.Minimum = Minimum
+            Item_Object.Maximum = Maximum
+            Item_Object.DecimalPlaces = Places
+        ElseIf TypeOf Item_Object Is ComboBox Then
+            Item_Object.DropDownStyle = ComboBoxStyle.DropDownList
+            Item_Object.Items.AddRange(Items.Split("|"c))
+        End If
+        Page.Controls.Add(Item)
+        Return Item
+    End Function
 End Class

@@ -2,4 +2,19 @@ Imports System.Drawing.Imaging
 Partial Public Class EN6041
     Inherits System.Windows.Forms.Form
 
+    Private Sub EN6041_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Dim Count_i As Integer
+
+        ' Forces are stored 100 above what is shown, so new data starts at a stored 100, force 0: a
+        ' stored 0 lies below the forces' limits.
+        For Count_i = 0 To 99
+            Schedule_data(Count_i, 2) = 100
+            Schedule_data(Count_i, 3) = 100
+            Schedule_data(Count_i, 4) = 100
+            Schedule_data(Count_i, 5) = 100
+            Schedule_data(Count_i, 29) = 100
+        Next
+        ' The Schedule tab is the one shown first.
+        Load_Schedule_Page()
+    End Sub
 End Class

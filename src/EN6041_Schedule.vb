@@ -6,6 +6,65 @@ Partial Public Class EN6041
     Inherits System.Windows.Forms.Form
 
     ' --------------------------------------------------------------------------------
+    ' Schedule Number
+    ' --------------------------------------------------------------------------------
+    Private Sub NumericUpDown_Schedule_Number_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown_Schedule_Number.ValueChanged
+        Schedule_Number = NumericUpDown_Schedule_Number.Value
+        Load_Schedule_Page()
+    End Sub
+
+    ' --------------------------------------------------------------------------------
+    ' Squeeze Time
+    ' --------------------------------------------------------------------------------
+    Private Sub NumericUpDown_Squeeze_Time_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown_Squeeze_Time.ValueChanged
+        Save_Schedule_NumericUpDown(NumericUpDown_Squeeze_Time, Schedule_data(NumericUpDown_Schedule_Number.Value, 0), 0)
+    End Sub
+
+    ' --------------------------------------------------------------------------------
+    ' Valve 1 --> 5 Check box for Schedule
+    ' --------------------------------------------------------------------------------
+    Private Sub CheckBox_Valve1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_Valve1.CheckedChanged
+        ' Valves 1 to 5 are bits 0 to 4 (&H1 to &H10) of word 1.
+        If CheckBox_Valve1.Checked = True Then
+            Schedule_data(NumericUpDown_Schedule_Number.Value, 1) = Schedule_data(NumericUpDown_Schedule_Number.Value, 1) Or &H1
+        Else
+            Schedule_data(NumericUpDown_Schedule_Number.Value, 1) = Schedule_data(NumericUpDown_Schedule_Number.Value, 1) And &HFFFE
+        End If
+    End Sub
+
+    Private Sub CheckBox_Valve2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_Valve2.CheckedChanged
+        If CheckBox_Valve2.Checked = True Then
+            Schedule_data(NumericUpDown_Schedule_Number.Value, 1) = Schedule_data(NumericUpDown_Schedule_Number.Value, 1) Or &H2
+        Else
+            Schedule_data(NumericUpDown_Schedule_Number.Value, 1) = Schedule_data(NumericUpDown_Schedule_Number.Value, 1) And &HFFFD
+        End If
+    End Sub
+
+    Private Sub CheckBox_Valve3_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_Valve3.CheckedChanged
+        If CheckBox_Valve3.Checked = True Then
+            Schedule_data(NumericUpDown_Schedule_Number.Value, 1) = Schedule_data(NumericUpDown_Schedule_Number.Value, 1) Or &H4
+        Else
+            Schedule_data(NumericUpDown_Schedule_Number.Value, 1) = Schedule_data(NumericUpDown_Schedule_Number.Value, 1) And &HFFFB
+        End If
+    End Sub
+
+    Private Sub CheckBox_Valve4_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_Valve4.CheckedChanged
+        If CheckBox_Valve4.Checked = True Then
+            Schedule_data(NumericUpDown_Schedule_Number.Value, 1) = Schedule_data(NumericUpDown_Schedule_Number.Value, 1) Or &H8
+        Else
+            Schedule_data(NumericUpDown_Schedule_Number.Value, 1) = Schedule_data(NumericUpDown_Schedule_Number.Value, 1) And &HFFF7
+        End If
+    End Sub
+
+    Private Sub CheckBox_Valve5_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_Valve5.CheckedChanged
+        If CheckBox_Valve5.Checked = True Then
+            Schedule_data(NumericUpDown_Schedule_Number.Value, 1) = Schedule_data(NumericUpDown_Schedule_Number.Value, 1) Or &H10
+        Else
+            Schedule_data(NumericUpDown_Schedule_Number.Value, 1) = Schedule_data(NumericUpDown_Schedule_Number.Value, 1) And &HFFEF
+        End If
+    End Sub
+
+    ' --------------------------------------------------------------------------------
     ' Valve 6 --> 7 --> 8 Check box for Schedule
     ' --------------------------------------------------------------------------------
     Private Sub CheckBox_Valve6_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_Valve6.CheckedChanged
@@ -99,6 +158,13 @@ Partial Public Class EN6041
         End If
 
         IPSC_Set_Display()
+    End Sub
+
+    ' --------------------------------------------------------------------------------
+    '	Force Pre-Limit Value
+    ' --------------------------------------------------------------------------------
+    Private Sub NumericUpDown_Force_Pre_Limit_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown_Force_Pre_Limit.ValueChanged
+        Save_Schedule_Force(NumericUpDown_Force_Pre_Limit, Schedule_data(NumericUpDown_Schedule_Number.Value, 29), 29)
     End Sub
 
     ' --------------------------------------------------------------------------------
@@ -306,6 +372,13 @@ Partial Public Class EN6041
     End Sub
 
     ' --------------------------------------------------------------------------------
+    '	Current 1 Pre-limit Value
+    ' --------------------------------------------------------------------------------
+    Private Sub NumericUpDown_Current1_Pre_Limit_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown_Current1_Pre_Limit.ValueChanged
+        Save_Schedule_Current(NumericUpDown_Current1_Pre_Limit, Schedule_data(NumericUpDown_Schedule_Number.Value, 31), 31)
+    End Sub
+
+    ' --------------------------------------------------------------------------------
     '	PW 1 Monitor
     ' --------------------------------------------------------------------------------
     Private Sub CheckBox_PW1_Monitor_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_PW1_Monitor.CheckedChanged
@@ -437,6 +510,13 @@ Partial Public Class EN6041
             Schedule_data(NumericUpDown_Schedule_Number.Value, 22) = Schedule_data(NumericUpDown_Schedule_Number.Value, 22) And &HF7FF
             NumericUpDown_Current2_Pre_Limit.Enabled = False
         End If
+    End Sub
+
+    ' --------------------------------------------------------------------------------
+    '	Current 2 Pre-Limit Value
+    ' --------------------------------------------------------------------------------
+    Private Sub NumericUpDown_Current2_Pre_Limit_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown_Current2_Pre_Limit.ValueChanged
+        Save_Schedule_Current(NumericUpDown_Current2_Pre_Limit, Schedule_data(NumericUpDown_Schedule_Number.Value, 32), 32)
     End Sub
 
     ' --------------------------------------------------------------------------------
@@ -575,6 +655,125 @@ Partial Public Class EN6041
         Else
             Interface_Object.ForeColor = Color.Red
         End If
+    End Sub
+
+    Public Sub Load_Schedule_NumericUpDown(ByRef Interface_Object As Object, ByVal Input_Data As Integer, ByVal Data_Position As Integer)
+        If Check_Schedule_Invalid(Input_Data, Data_Position) = False Then
+            Interface_Object.Value = Input_Data
+            Interface_Object.ForeColor = Color.Black
+        Else
+            Interface_Object.Value = Sch_Max_Min(Data_Position * 2 + 1) 'maxim
+            Interface_Object.ForeColor = Color.Red
+        End If
+    End Sub
+    Public Sub Load_Schedule_Force(ByRef Interface_Object As Object, ByVal Input_Data As Integer, ByVal Data_Position As Integer)
+        If Check_Schedule_Invalid(Input_Data, Data_Position) = False Then
+            Interface_Object.Value = Input_Data - 100
+            Interface_Object.ForeColor = Color.Black
+        Else
+            Interface_Object.Value = Sch_Max_Min(Data_Position * 2 + 1) - 100 'maxim
+            Interface_Object.ForeColor = Color.Red
+        End If
+    End Sub
+    Public Sub Load_Schedule_ComboBox(ByRef Interface_Object As Object, ByVal Input_Data As Integer, ByVal Data_Position As Integer)
+        If Check_Schedule_Invalid(Input_Data, Data_Position) = False Then
+            Interface_Object.SelectedIndex = Input_Data
+            Interface_Object.ForeColor = Color.Black
+        Else
+            Interface_Object.SelectedIndex = Sch_Max_Min(Data_Position * 2 + 1) 'maxim
+            Interface_Object.ForeColor = Color.Red
+        End If
+    End Sub
+    Public Sub Load_Schedule_Current(ByRef Interface_Object As Object, ByVal Input_Data As Integer, ByVal Data_Position As Integer)
+        If Check_Schedule_Invalid(Input_Data, Data_Position) = False Then
+            Interface_Object.Value = Input_Data / 100
+            Interface_Object.ForeColor = Color.Black
+        Else
+            Interface_Object.Value = Sch_Max_Min(Data_Position * 2 + 1) / 100 'maxim
+            Interface_Object.ForeColor = Color.Red
+        End If
+    End Sub
+    Public Sub Load_Schedule_Offset(ByRef Interface_Object As Object, ByVal Input_Data As Integer, ByVal Data_Position As Integer)
+        ' A word above &H7FFF holds a negative offset in two's complement.
+        If Input_Data > &H7FFF Then Input_Data = Input_Data - &H10000
+        Load_Schedule_NumericUpDown(Interface_Object, Input_Data, Data_Position)
+    End Sub
+
+    ''' <summary>
+    ''' Shows schedule Schedule_Number on the Schedule page. Each control that changes raises its
+    ''' handler, which stores what it shows.
+    ''' </summary>
+    Public Sub Load_Schedule_Page()
+        Load_Schedule_NumericUpDown(NumericUpDown_Squeeze_Time, Schedule_data(Schedule_Number, 0), 0)
+        CheckBox_Valve1.Checked = (Schedule_data(Schedule_Number, 1) And &H1) <> 0
+        CheckBox_Valve2.Checked = (Schedule_data(Schedule_Number, 1) And &H2) <> 0
+        CheckBox_Valve3.Checked = (Schedule_data(Schedule_Number, 1) And &H4) <> 0
+        CheckBox_Valve4.Checked = (Schedule_data(Schedule_Number, 1) And &H8) <> 0
+        CheckBox_Valve5.Checked = (Schedule_data(Schedule_Number, 1) And &H10) <> 0
+        CheckBox_Valve6.Checked = (Schedule_data(Schedule_Number, 1) And &H20) <> 0
+        CheckBox_Valve7.Checked = (Schedule_data(Schedule_Number, 1) And &H40) <> 0
+        CheckBox_valve8.Checked = (Schedule_data(Schedule_Number, 1) And &H80) <> 0
+        Load_Schedule_Force(NumericUpDown_PV_Pressure, Schedule_data(Schedule_Number, 2), 2)
+        Load_Schedule_Force(NumericUpDown_PV_Trigger, Schedule_data(Schedule_Number, 3), 3)
+        Load_Schedule_Force(NumericUpDown_PV_High, Schedule_data(Schedule_Number, 4), 4)
+        Load_Schedule_Force(NumericUpDown_PV_Low, Schedule_data(Schedule_Number, 5), 5)
+        Load_Schedule_NumericUpDown(NumericUpDown_Weld1_Time, Schedule_data(Schedule_Number, 6), 6)
+        Load_Schedule_NumericUpDown(NumericUpDown_Weld1_Heat, Schedule_data(Schedule_Number, 7), 7)
+        Load_Schedule_Current(NumericUpDown_Weld1_Current, Schedule_data(Schedule_Number, 8), 8)
+        Load_Schedule_Current(NumericUpDown_Weld1_High, Schedule_data(Schedule_Number, 9), 9)
+        Load_Schedule_Current(NumericUpDown_Weld1_Low, Schedule_data(Schedule_Number, 10), 10)
+        Load_Schedule_NumericUpDown(NumericUpDown_Cool1_Time, Schedule_data(Schedule_Number, 11), 11)
+        Load_Schedule_NumericUpDown(NumericUpDown_Slope_Time, Schedule_data(Schedule_Number, 12), 12)
+        Load_Schedule_NumericUpDown(NumericUpDown_Weld2_time, Schedule_data(Schedule_Number, 13), 13)
+        Load_Schedule_NumericUpDown(NumericUpDown_Weld2_Heat, Schedule_data(Schedule_Number, 14), 14)
+        Load_Schedule_Current(NumericUpDown_Weld2_Current, Schedule_data(Schedule_Number, 15), 15)
+        Load_Schedule_Current(NumericUpDown_Weld2_High, Schedule_data(Schedule_Number, 16), 16)
+        Load_Schedule_Current(NumericUpDown_Weld2_Low, Schedule_data(Schedule_Number, 17), 17)
+        Load_Schedule_NumericUpDown(NumericUpDown_Cool2_Time, Schedule_data(Schedule_Number, 18), 18)
+        Load_Schedule_NumericUpDown(NumericUpDown_Hold_Time, Schedule_data(Schedule_Number, 19), 19)
+        Load_Schedule_NumericUpDown(NumericUpDown_Off_Time, Schedule_data(Schedule_Number, 20), 20)
+        Load_Schedule_NumericUpDown(NumericUpDown_Impulse, Schedule_data(Schedule_Number, 21), 21)
+
+        RadioButton_Weld1_CC.Checked = (Schedule_data(Schedule_Number, 22) And &H1) <> 0
+        RadioButton_Weld1_PW.Checked = (Schedule_data(Schedule_Number, 22) And &H1) = 0
+        CheckBox_Current1_Monitor.Checked = (Schedule_data(Schedule_Number, 22) And &H2) <> 0
+        RadioButton_Weld2_CC.Checked = (Schedule_data(Schedule_Number, 22) And &H4) <> 0
+        RadioButton_Weld2_PW.Checked = (Schedule_data(Schedule_Number, 22) And &H4) = 0
+        CheckBox_Weld2_Monitor.Checked = (Schedule_data(Schedule_Number, 22) And &H8) <> 0
+        CheckBox_Force_Monitor.Checked = (Schedule_data(Schedule_Number, 22) And &H10) <> 0
+        ComboBox_Psense.SelectedIndex = (Schedule_data(Schedule_Number, 22) And &H60) \ 32
+        CheckBox_PW1_Monitor.Checked = (Schedule_data(Schedule_Number, 22) And &H80) <> 0
+        CheckBox_PW2_Monitor.Checked = (Schedule_data(Schedule_Number, 22) And &H100) <> 0
+        CheckBox_Force_Pre_Limit.Checked = (Schedule_data(Schedule_Number, 22) And &H200) <> 0
+        CheckBox_Current1_Pre_Limit.Checked = (Schedule_data(Schedule_Number, 22) And &H400) <> 0
+        CheckBox_Current2_Pre_Limit.Checked = (Schedule_data(Schedule_Number, 22) And &H800) <> 0
+
+        Load_Schedule_ComboBox(ComboBox_Cycle_Mode, Schedule_data(Schedule_Number, 23), 23)
+        Load_Schedule_NumericUpDown(NumericUpDown_W1_PW_High, Schedule_data(Schedule_Number, 24), 24)
+        Load_Schedule_NumericUpDown(NumericUpDown_W1_PW_Low, Schedule_data(Schedule_Number, 25), 25)
+        Load_Schedule_NumericUpDown(NumericUpDown_W2_PW_High, Schedule_data(Schedule_Number, 26), 26)
+        Load_Schedule_NumericUpDown(NumericUpDown_W2_PW_Low, Schedule_data(Schedule_Number, 27), 27)
+        Load_Schedule_Offset(NumericUpDown_Current_Offset, Schedule_data(Schedule_Number, 28), 28)
+        Load_Schedule_Force(NumericUpDown_Force_Pre_Limit, Schedule_data(Schedule_Number, 29), 29)
+        ' The contactor is shown from 1; its handler checks and stores it from 0.
+        NumericUpDown_Contactor_Number.Value = Schedule_data(Schedule_Number, 30) + 1
+        Load_Schedule_Current(NumericUpDown_Current1_Pre_Limit, Schedule_data(Schedule_Number, 31), 31)
+        Load_Schedule_Current(NumericUpDown_Current2_Pre_Limit, Schedule_data(Schedule_Number, 32), 32)
+
+        ' A box whose state does not change raises no event, so the flag handlers run here to leave
+        ' each input enabled as the stored flags say. The pre-limits go first: a monitor that is off
+        ' then disables its pre-limit input whatever the pre-limit bit is.
+        CheckBox_Force_Pre_Limit_CheckedChanged(Nothing, Nothing)
+        CheckBox_Current1_Pre_Limit_CheckedChanged(Nothing, Nothing)
+        CheckBox_Current2_Pre_Limit_CheckedChanged(Nothing, Nothing)
+        CheckBox_Force_Monitor_CheckedChanged(Nothing, Nothing)
+        CheckBox_Current1_Monitor_CheckedChanged(Nothing, Nothing)
+        CheckBox_Current2_Monitor_CheckedChanged(Nothing, Nothing)
+        CheckBox_PW1_Monitor_CheckedChanged(Nothing, Nothing)
+        CheckBox_PW2_Monitor_CheckedChanged(Nothing, Nothing)
+        RadioButton_Weld1_CC_CheckedChanged(Nothing, Nothing)
+        RadioButton_Weld2_CC_CheckedChanged(Nothing, Nothing)
+        ComboBox_Psense_SelectedIndexChanged(Nothing, Nothing)
     End Sub
 
     ' --------------------------------------------------------------------------------
