@@ -14,7 +14,23 @@ Partial Public Class EN6041
             Schedule_data(Count_i, 5) = 100
             Schedule_data(Count_i, 29) = 100
         Next
+        For Count_i = 30 To 39
+            Stepper_Data(Count_i) = 100
+        Next
         ' The Schedule tab is the one shown first.
         Load_Schedule_Page()
+    End Sub
+
+    ''' <summary>
+    ''' Loads the page of the tab that is selected.
+    ''' </summary>
+    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
+        If TabControl1.SelectedTab Is TabPage_Schedule Then
+            Load_Schedule_Page()
+        ElseIf TabControl1.SelectedTab Is TabPage_Stepper Then
+            Load_Stepper_Page()
+            ' A load that changes no value raises no handler, so the table follows the data here.
+            Refresh_Stepper_Array()
+        End If
     End Sub
 End Class

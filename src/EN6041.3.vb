@@ -225,6 +225,106 @@ Partial Public Class EN6041
         Save_Stepper_NumericUpDown(NumericUpDown_Stepper_Heat6, Stepper_Data(16), 1)
         Refresh_Stepper_Array()
     End Sub
+    Private Sub NumericUpDown_Stepper_Heat7_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Heat7.ValueChanged
+        Save_Stepper_NumericUpDown(NumericUpDown_Stepper_Heat7, Stepper_Data(17), 1)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Heat8_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Heat8.ValueChanged
+        Save_Stepper_NumericUpDown(NumericUpDown_Stepper_Heat8, Stepper_Data(18), 1)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Heat9_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Heat9.ValueChanged
+        Save_Stepper_NumericUpDown(NumericUpDown_Stepper_Heat9, Stepper_Data(19), 1)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Current0_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Current0.ValueChanged
+        Save_Stepper_Current(NumericUpDown_Stepper_Current0, Stepper_Data(20), 2)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Current1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Current1.ValueChanged
+        Save_Stepper_Current(NumericUpDown_Stepper_Current1, Stepper_Data(21), 2)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Current2_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Current2.ValueChanged
+        Save_Stepper_Current(NumericUpDown_Stepper_Current2, Stepper_Data(22), 2)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Current3_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Current3.ValueChanged
+        Save_Stepper_Current(NumericUpDown_Stepper_Current3, Stepper_Data(23), 2)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Current4_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Current4.ValueChanged
+        Save_Stepper_Current(NumericUpDown_Stepper_Current4, Stepper_Data(24), 2)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Current5_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Current5.ValueChanged
+        Save_Stepper_Current(NumericUpDown_Stepper_Current5, Stepper_Data(25), 2)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Current6_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Current6.ValueChanged
+        Save_Stepper_Current(NumericUpDown_Stepper_Current6, Stepper_Data(26), 2)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Current7_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Current7.ValueChanged
+        Save_Stepper_Current(NumericUpDown_Stepper_Current7, Stepper_Data(27), 2)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Current8_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Current8.ValueChanged
+        Save_Stepper_Current(NumericUpDown_Stepper_Current8, Stepper_Data(28), 2)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Current9_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Current9.ValueChanged
+        Save_Stepper_Current(NumericUpDown_Stepper_Current9, Stepper_Data(29), 2)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Force0_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Force0.ValueChanged
+        Save_Stepper_Force_NumericUpDown(NumericUpDown_Stepper_Force0, Stepper_Data(30), 3)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Force1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Force1.ValueChanged
+        Save_Stepper_Force_NumericUpDown(NumericUpDown_Stepper_Force1, Stepper_Data(31), 3)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Force2_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Force2.ValueChanged
+        Save_Stepper_Force_NumericUpDown(NumericUpDown_Stepper_Force2, Stepper_Data(32), 3)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Force3_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Force3.ValueChanged
+        Save_Stepper_Force_NumericUpDown(NumericUpDown_Stepper_Force3, Stepper_Data(33), 3)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Force4_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Force4.ValueChanged
+        Save_Stepper_Force_NumericUpDown(NumericUpDown_Stepper_Force4, Stepper_Data(34), 3)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Force5_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Force5.ValueChanged
+        Save_Stepper_Force_NumericUpDown(NumericUpDown_Stepper_Force5, Stepper_Data(35), 3)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Force6_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Force6.ValueChanged
+        Save_Stepper_Force_NumericUpDown(NumericUpDown_Stepper_Force6, Stepper_Data(36), 3)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Force7_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Force7.ValueChanged
+        Save_Stepper_Force_NumericUpDown(NumericUpDown_Stepper_Force7, Stepper_Data(37), 3)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Force8_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Force8.ValueChanged
+        Save_Stepper_Force_NumericUpDown(NumericUpDown_Stepper_Force8, Stepper_Data(38), 3)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Force9_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Force9.ValueChanged
+        Save_Stepper_Force_NumericUpDown(NumericUpDown_Stepper_Force9, Stepper_Data(39), 3)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub ComboBox_Stepper_Control_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox_Stepper_Control.SelectedIndexChanged
+        Save_Stepper_ComboBox(ComboBox_Stepper_Control, Stepper_Data(40), 4)
+        Refresh_Stepper_Array()
+    End Sub
+    Private Sub NumericUpDown_Stepper_Prewarm_Count_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown_Stepper_Prewarm_Count.ValueChanged
+        Save_Stepper_NumericUpDown(NumericUpDown_Stepper_Prewarm_Count, Stepper_Data(42), 6)
+        Refresh_Stepper_Array()
+    End Sub
     ''' <summary>
     ''' Stepper_Data layout as Load_Stepper_Page gives it: 0-9 counts, 10-19 heat, 20-29 current
     ''' (in hundredths), 30-39 force (100 above what is shown), 40 control mode, 41 done count and
