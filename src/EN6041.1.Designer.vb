@@ -78,6 +78,25 @@ Partial Class EN6041
         CheckBox_Valve7 = Place(Of CheckBox)(TabPage_Schedule, "Valve 7", 3, 6)
         CheckBox_valve8 = Place(Of CheckBox)(TabPage_Schedule, "Valve 8", 3, 7)
 
+        'Event
+        NumericUpDown_Event_Schedule = Place(Of NumericUpDown)(TabPage_Event, "Schedule", 0, 0, Maximum:=99)
+        ComboBox_Event_Interval0 = Place(Of ComboBox)(TabPage_Event, "Event 1 interval", 0, 2, Items:="Squeeze|Weld 1|Cool 1|Slope|Weld 2|Cool 2|Hold|Off")
+        ComboBox_Event_State0 = Place(Of ComboBox)(TabPage_Event, "Event 1 state", 0, 3, Items:="Off|On")
+        ComboBox_Event_Channel0 = Place(Of ComboBox)(TabPage_Event, "Event 1 output", 0, 4, Items:="Output 1|Output 2|Output 3|Output 4")
+        NumericUpDown_Event_Delay0 = Place(Of NumericUpDown)(TabPage_Event, "Event 1 delay (cycles)", 0, 5)
+        ComboBox_Event_Interval1 = Place(Of ComboBox)(TabPage_Event, "Event 2 interval", 1, 2, Items:="Squeeze|Weld 1|Cool 1|Slope|Weld 2|Cool 2|Hold|Off")
+        ComboBox_Event_State1 = Place(Of ComboBox)(TabPage_Event, "Event 2 state", 1, 3, Items:="Off|On")
+        ComboBox_Event_Channel1 = Place(Of ComboBox)(TabPage_Event, "Event 2 output", 1, 4, Items:="Output 1|Output 2|Output 3|Output 4")
+        NumericUpDown_Event_Delay1 = Place(Of NumericUpDown)(TabPage_Event, "Event 2 delay (cycles)", 1, 5)
+        ComboBox_Event_Interval2 = Place(Of ComboBox)(TabPage_Event, "Event 3 interval", 2, 2, Items:="Squeeze|Weld 1|Cool 1|Slope|Weld 2|Cool 2|Hold|Off")
+        ComboBox_Event_State2 = Place(Of ComboBox)(TabPage_Event, "Event 3 state", 2, 3, Items:="Off|On")
+        ComboBox_Event_Channel2 = Place(Of ComboBox)(TabPage_Event, "Event 3 output", 2, 4, Items:="Output 1|Output 2|Output 3|Output 4")
+        NumericUpDown_Event_Delay2 = Place(Of NumericUpDown)(TabPage_Event, "Event 3 delay (cycles)", 2, 5)
+        ComboBox_Event_Interval3 = Place(Of ComboBox)(TabPage_Event, "Event 4 interval", 3, 2, Items:="Squeeze|Weld 1|Cool 1|Slope|Weld 2|Cool 2|Hold|Off")
+        ComboBox_Event_State3 = Place(Of ComboBox)(TabPage_Event, "Event 4 state", 3, 3, Items:="Off|On")
+        ComboBox_Event_Channel3 = Place(Of ComboBox)(TabPage_Event, "Event 4 output", 3, 4, Items:="Output 1|Output 2|Output 3|Output 4")
+        NumericUpDown_Event_Delay3 = Place(Of NumericUpDown)(TabPage_Event, "Event 4 delay (cycles)", 3, 5)
+
         'Stepper
         NumericUpDown_Stepper_Count0 = Place(Of NumericUpDown)(TabPage_Stepper, "Step 1 count", 0, 0, Maximum:=10000)
         NumericUpDown_Stepper_Count1 = Place(Of NumericUpDown)(TabPage_Stepper, "Step 2 count", 0, 1, Maximum:=10000)

@@ -31,6 +31,8 @@ Partial Public Class EN6041
             Load_Stepper_Page()
             ' A load that changes no value raises no handler, so the table follows the data here.
             Refresh_Stepper_Array()
+        ElseIf TabControl1.SelectedTab Is TabPage_Event Then
+            Load_Event_Page()
         End If
     End Sub
 End Class

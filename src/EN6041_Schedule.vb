@@ -834,4 +834,112 @@ Partial Public Class EN6041
         End If
     End Sub
 
+    Public Sub Load_Event_ComboBox(ByRef Event_Object As Object, Input_Data As Integer, Event_Position As Integer)
+        If Check_Event_Invalid(Input_Data, Event_Position) = False Then
+            Event_Object.SelectedIndex = Input_Data
+            Event_Object.ForeColor = Color.Black
+        Else
+            Event_Object.SelectedIndex = Evt_Max_Min(Event_Position * 2 + 1)
+            Event_Object.ForeColor = Color.Red
+        End If
+    End Sub
+
+    Public Sub Save_Event_ComboBox(ByRef Event_Object As Object, ByRef Input_Data As Integer, Event_Position As Integer)
+        If Check_Event_Invalid(Event_Object.SelectedIndex, Event_Position) = False Then
+            Input_Data = Event_Object.SelectedIndex
+            Event_Object.ForeColor = Color.Black
+        Else
+            Event_Object.ForeColor = Color.Red
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows the events of the schedule in NumericUpDown_Event_Schedule.
+    ''' </summary>
+    Public Sub Load_Event_Page()
+        Load_Event_ComboBox(ComboBox_Event_Interval0, Event_Data(NumericUpDown_Event_Schedule.Value, 0), 0)
+        Load_Event_ComboBox(ComboBox_Event_State0, Event_Data(NumericUpDown_Event_Schedule.Value, 1), 1)
+        Load_Event_ComboBox(ComboBox_Event_Channel0, Event_Data(NumericUpDown_Event_Schedule.Value, 2), 2)
+        Load_Event_NumericUpDown(NumericUpDown_Event_Delay0, Event_Data(NumericUpDown_Event_Schedule.Value, 3), 3)
+        Load_Event_ComboBox(ComboBox_Event_Interval1, Event_Data(NumericUpDown_Event_Schedule.Value, 4), 0)
+        Load_Event_ComboBox(ComboBox_Event_State1, Event_Data(NumericUpDown_Event_Schedule.Value, 5), 1)
+        Load_Event_ComboBox(ComboBox_Event_Channel1, Event_Data(NumericUpDown_Event_Schedule.Value, 6), 2)
+        Load_Event_NumericUpDown(NumericUpDown_Event_Delay1, Event_Data(NumericUpDown_Event_Schedule.Value, 7), 3)
+        Load_Event_ComboBox(ComboBox_Event_Interval2, Event_Data(NumericUpDown_Event_Schedule.Value, 8), 0)
+        Load_Event_ComboBox(ComboBox_Event_State2, Event_Data(NumericUpDown_Event_Schedule.Value, 9), 1)
+        Load_Event_ComboBox(ComboBox_Event_Channel2, Event_Data(NumericUpDown_Event_Schedule.Value, 10), 2)
+        Load_Event_NumericUpDown(NumericUpDown_Event_Delay2, Event_Data(NumericUpDown_Event_Schedule.Value, 11), 3)
+        Load_Event_ComboBox(ComboBox_Event_Interval3, Event_Data(NumericUpDown_Event_Schedule.Value, 12), 0)
+        Load_Event_ComboBox(ComboBox_Event_State3, Event_Data(NumericUpDown_Event_Schedule.Value, 13), 1)
+        Load_Event_ComboBox(ComboBox_Event_Channel3, Event_Data(NumericUpDown_Event_Schedule.Value, 14), 2)
+        Load_Event_NumericUpDown(NumericUpDown_Event_Delay3, Event_Data(NumericUpDown_Event_Schedule.Value, 15), 3)
+    End Sub
+
+    Private Sub NumericUpDown_Event_Schedule_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown_Event_Schedule.ValueChanged
+        Load_Event_Page()
+    End Sub
+
+    Private Sub ComboBox_Event_Interval0_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Event_Interval0.SelectedIndexChanged
+        Save_Event_ComboBox(ComboBox_Event_Interval0, Event_Data(NumericUpDown_Event_Schedule.Value, 0), 0)
+    End Sub
+
+    Private Sub ComboBox_Event_State0_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Event_State0.SelectedIndexChanged
+        Save_Event_ComboBox(ComboBox_Event_State0, Event_Data(NumericUpDown_Event_Schedule.Value, 1), 1)
+    End Sub
+
+    Private Sub ComboBox_Event_Channel0_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Event_Channel0.SelectedIndexChanged
+        Save_Event_ComboBox(ComboBox_Event_Channel0, Event_Data(NumericUpDown_Event_Schedule.Value, 2), 2)
+    End Sub
+
+    Private Sub NumericUpDown_Event_Delay0_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown_Event_Delay0.ValueChanged
+        Save_Event_NumericUpDown(NumericUpDown_Event_Delay0, Event_Data(NumericUpDown_Event_Schedule.Value, 3), 3)
+    End Sub
+
+    Private Sub ComboBox_Event_Interval1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Event_Interval1.SelectedIndexChanged
+        Save_Event_ComboBox(ComboBox_Event_Interval1, Event_Data(NumericUpDown_Event_Schedule.Value, 4), 0)
+    End Sub
+
+    Private Sub ComboBox_Event_State1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Event_State1.SelectedIndexChanged
+        Save_Event_ComboBox(ComboBox_Event_State1, Event_Data(NumericUpDown_Event_Schedule.Value, 5), 1)
+    End Sub
+
+    Private Sub ComboBox_Event_Channel1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Event_Channel1.SelectedIndexChanged
+        Save_Event_ComboBox(ComboBox_Event_Channel1, Event_Data(NumericUpDown_Event_Schedule.Value, 6), 2)
+    End Sub
+
+    Private Sub NumericUpDown_Event_Delay1_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown_Event_Delay1.ValueChanged
+        Save_Event_NumericUpDown(NumericUpDown_Event_Delay1, Event_Data(NumericUpDown_Event_Schedule.Value, 7), 3)
+    End Sub
+
+    Private Sub ComboBox_Event_Interval2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Event_Interval2.SelectedIndexChanged
+        Save_Event_ComboBox(ComboBox_Event_Interval2, Event_Data(NumericUpDown_Event_Schedule.Value, 8), 0)
+    End Sub
+
+    Private Sub ComboBox_Event_State2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Event_State2.SelectedIndexChanged
+        Save_Event_ComboBox(ComboBox_Event_State2, Event_Data(NumericUpDown_Event_Schedule.Value, 9), 1)
+    End Sub
+
+    Private Sub ComboBox_Event_Channel2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Event_Channel2.SelectedIndexChanged
+        Save_Event_ComboBox(ComboBox_Event_Channel2, Event_Data(NumericUpDown_Event_Schedule.Value, 10), 2)
+    End Sub
+
+    Private Sub NumericUpDown_Event_Delay2_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown_Event_Delay2.ValueChanged
+        Save_Event_NumericUpDown(NumericUpDown_Event_Delay2, Event_Data(NumericUpDown_Event_Schedule.Value, 11), 3)
+    End Sub
+
+    Private Sub ComboBox_Event_Interval3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Event_Interval3.SelectedIndexChanged
+        Save_Event_ComboBox(ComboBox_Event_Interval3, Event_Data(NumericUpDown_Event_Schedule.Value, 12), 0)
+    End Sub
+
+    Private Sub ComboBox_Event_State3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Event_State3.SelectedIndexChanged
+        Save_Event_ComboBox(ComboBox_Event_State3, Event_Data(NumericUpDown_Event_Schedule.Value, 13), 1)
+    End Sub
+
+    Private Sub ComboBox_Event_Channel3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Event_Channel3.SelectedIndexChanged
+        Save_Event_ComboBox(ComboBox_Event_Channel3, Event_Data(NumericUpDown_Event_Schedule.Value, 14), 2)
+    End Sub
+
+    Private Sub NumericUpDown_Event_Delay3_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown_Event_Delay3.ValueChanged
+        Save_Event_NumericUpDown(NumericUpDown_Event_Delay3, Event_Data(NumericUpDown_Event_Schedule.Value, 15), 3)
+    End Sub
 End Class
