@@ -33,6 +33,8 @@ Partial Public Class EN6041
             Refresh_Stepper_Array()
         ElseIf TabControl1.SelectedTab Is TabPage_Event Then
             Load_Event_Page()
+        ElseIf TabControl1.SelectedTab Is TabPage_Config Or TabControl1.SelectedTab Is TabPage_Counter Or TabControl1.SelectedTab Is TabPage_Calibration Then
+            Load_Config_Page()
         End If
     End Sub
 End Class
