@@ -35,6 +35,8 @@ Partial Public Class EN6041
             Load_Event_Page()
         ElseIf TabControl1.SelectedTab Is TabPage_Config Or TabControl1.SelectedTab Is TabPage_Counter Or TabControl1.SelectedTab Is TabPage_Calibration Then
             Load_Config_Page()
+        ElseIf TabControl1.SelectedTab Is TabPage_IO_Map Then
+            Load_IO_Map_Page()
         End If
     End Sub
 End Class
