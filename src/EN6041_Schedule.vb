@@ -704,6 +704,8 @@ Partial Public Class EN6041
     ''' handler, which stores what it shows.
     ''' </summary>
     Public Sub Load_Schedule_Page()
+        Dim Offset_All As Boolean
+
         Load_Schedule_NumericUpDown(NumericUpDown_Squeeze_Time, Schedule_data(Schedule_Number, 0), 0)
         CheckBox_Valve1.Checked = (Schedule_data(Schedule_Number, 1) And &H1) <> 0
         CheckBox_Valve2.Checked = (Schedule_data(Schedule_Number, 1) And &H2) <> 0
@@ -753,7 +755,12 @@ Partial Public Class EN6041
         Load_Schedule_NumericUpDown(NumericUpDown_W1_PW_Low, Schedule_data(Schedule_Number, 25), 25)
         Load_Schedule_NumericUpDown(NumericUpDown_W2_PW_High, Schedule_data(Schedule_Number, 26), 26)
         Load_Schedule_NumericUpDown(NumericUpDown_W2_PW_Low, Schedule_data(Schedule_Number, 27), 27)
+        ' Showing a schedule's offset is no edit of it: the box is cleared meanwhile, so that the
+        ' offset handler does not copy it over every other schedule.
+        Offset_All = CheckBox_Current_Offset_All.Checked
+        CheckBox_Current_Offset_All.Checked = False
         Load_Schedule_Offset(NumericUpDown_Current_Offset, Schedule_data(Schedule_Number, 28), 28)
+        CheckBox_Current_Offset_All.Checked = Offset_All
         Load_Schedule_Force(NumericUpDown_Force_Pre_Limit, Schedule_data(Schedule_Number, 29), 29)
         ' The contactor is shown from 1; its handler checks and stores it from 0.
         NumericUpDown_Contactor_Number.Value = Schedule_data(Schedule_Number, 30) + 1

@@ -104,6 +104,8 @@ Public Class ScheduleTests
             Window.NumericUpDown_Schedule_Number.Value = 2
             Assert.Equal(-5D, Window.NumericUpDown_Current_Offset.Value)
             Window.CheckBox_Current_Offset_All.Checked = True
+            Window.NumericUpDown_Schedule_Number.Value = 3
+            Assert.Equal({&HFFFB, 0}, {Window.Schedule_data(2, 28), Window.Schedule_data(3, 28)})
             Window.NumericUpDown_Current_Offset.Value = 7
             Assert.Equal({7, 7, 7}, {Window.Schedule_data(0, 28), Window.Schedule_data(2, 28), Window.Schedule_data(99, 28)})
         End Using
