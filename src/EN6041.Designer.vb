@@ -42,7 +42,7 @@ Partial Class EN6041
     Friend WithEvents Label22 As System.Windows.Forms.Label
     Friend WithEvents Label25 As System.Windows.Forms.Label
     Friend WithEvents Label23 As System.Windows.Forms.Label
-    Friend WithEvents CheckBox_Weld2_Monitor As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Current2_Monitor As System.Windows.Forms.CheckBox
     Friend WithEvents NumericUpDown_Cool1_Time As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label16 As System.Windows.Forms.Label
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox

@@ -50,7 +50,7 @@ Partial Class EN6041
         NumericUpDown_Weld1_Low = Place(Of NumericUpDown)(TabPage_Schedule, "Current 1 low (kA)", 1, 10, Places:=2)
         CheckBox_Current1_Pre_Limit = Place(Of CheckBox)(TabPage_Schedule, "Current 1 pre-limit", 1, 11)
         NumericUpDown_Current1_Pre_Limit = Place(Of NumericUpDown)(TabPage_Schedule, "Pre-limit 1 (kA)", 1, 12, Places:=2)
-        CheckBox_Weld2_Monitor = Place(Of CheckBox)(TabPage_Schedule, "Current 2 monitor", 1, 13)
+        CheckBox_Current2_Monitor = Place(Of CheckBox)(TabPage_Schedule, "Current 2 monitor", 1, 13)
         NumericUpDown_Weld2_High = Place(Of NumericUpDown)(TabPage_Schedule, "Current 2 high (kA)", 1, 14, Places:=2)
         NumericUpDown_Weld2_Low = Place(Of NumericUpDown)(TabPage_Schedule, "Current 2 low (kA)", 1, 15, Places:=2)
         CheckBox_Current2_Pre_Limit = Place(Of CheckBox)(TabPage_Schedule, "Current 2 pre-limit", 1, 16)

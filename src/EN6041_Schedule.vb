@@ -477,8 +477,8 @@ Partial Public Class EN6041
     ' --------------------------------------------------------------------------------
     '	Current 2 Monitor
     ' --------------------------------------------------------------------------------
-    Private Sub CheckBox_Current2_Monitor_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_Weld2_Monitor.CheckedChanged
-        If CheckBox_Weld2_Monitor.Checked = True Then
+    Private Sub CheckBox_Current2_Monitor_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_Current2_Monitor.CheckedChanged
+        If CheckBox_Current2_Monitor.Checked = True Then
             Schedule_data(NumericUpDown_Schedule_Number.Value, 22) = Schedule_data(NumericUpDown_Schedule_Number.Value, 22) Or &H8
             NumericUpDown_Weld2_High.Enabled = True
             NumericUpDown_Weld2_Low.Enabled = True
@@ -741,7 +741,7 @@ Partial Public Class EN6041
         CheckBox_Current1_Monitor.Checked = (Schedule_data(Schedule_Number, 22) And &H2) <> 0
         RadioButton_Weld2_CC.Checked = (Schedule_data(Schedule_Number, 22) And &H4) <> 0
         RadioButton_Weld2_PW.Checked = (Schedule_data(Schedule_Number, 22) And &H4) = 0
-        CheckBox_Weld2_Monitor.Checked = (Schedule_data(Schedule_Number, 22) And &H8) <> 0
+        CheckBox_Current2_Monitor.Checked = (Schedule_data(Schedule_Number, 22) And &H8) <> 0
         CheckBox_Force_Monitor.Checked = (Schedule_data(Schedule_Number, 22) And &H10) <> 0
         ComboBox_Psense.SelectedIndex = (Schedule_data(Schedule_Number, 22) And &H60) \ 32
         CheckBox_PW1_Monitor.Checked = (Schedule_data(Schedule_Number, 22) And &H80) <> 0
