@@ -39,7 +39,7 @@ Partial Class EN6041
     Friend WithEvents Label232 As System.Windows.Forms.Label
     Friend WithEvents Button_IPC_Copy_PT2 As System.Windows.Forms.Button
     Friend WithEvents Button_IPC_COPY_PT1 As System.Windows.Forms.Button
-    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox_IPS_Calibration As System.Windows.Forms.GroupBox
     Friend WithEvents Button_IPS_Copy_PT2 As System.Windows.Forms.Button
     Friend WithEvents Button_IPS_Copy_PT1 As System.Windows.Forms.Button
     Friend WithEvents Label234 As System.Windows.Forms.Label

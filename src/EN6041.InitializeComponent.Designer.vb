@@ -191,12 +191,12 @@ Partial Class EN6041
         NumericUpDown_IPC_PT1_Current = Place(Of NumericUpDown)(TabPage_Calibration, "IPC point 1 (kA)", 0, 1, Places:=2)
         NumericUpDown_IPC_PT2_Force = Place(Of NumericUpDown)(TabPage_Calibration, "IPC point 2 force", 0, 2)
         NumericUpDown_IPC_PT2_Current = Place(Of NumericUpDown)(TabPage_Calibration, "IPC point 2 (kA)", 0, 3, Places:=2)
-        GroupBox11 = Place(Of GroupBox)(TabPage_Calibration, "IPS calibration", 1, 0)
-        GroupBox11.Size = New Size(250, 130)
-        NumericUpDown_IPS_PT1_Force = Place(Of NumericUpDown)(GroupBox11, "Point 1 force", 0, 0)
-        NumericUpDown_IPS_PT1_Current = Place(Of NumericUpDown)(GroupBox11, "Point 1 current (kA)", 0, 1, Places:=2)
-        NumericUpDown_IPS_PT2_Force = Place(Of NumericUpDown)(GroupBox11, "Point 2 force", 0, 2)
-        NumericUpDown_IPS_PT2_Current = Place(Of NumericUpDown)(GroupBox11, "Point 2 current (kA)", 0, 3, Places:=2)
+        GroupBox_IPS_Calibration = Place(Of GroupBox)(TabPage_Calibration, "IPS calibration", 1, 0)
+        GroupBox_IPS_Calibration.Size = New Size(250, 130)
+        NumericUpDown_IPS_PT1_Force = Place(Of NumericUpDown)(GroupBox_IPS_Calibration, "Point 1 force", 0, 0)
+        NumericUpDown_IPS_PT1_Current = Place(Of NumericUpDown)(GroupBox_IPS_Calibration, "Point 1 current (kA)", 0, 1, Places:=2)
+        NumericUpDown_IPS_PT2_Force = Place(Of NumericUpDown)(GroupBox_IPS_Calibration, "Point 2 force", 0, 2)
+        NumericUpDown_IPS_PT2_Current = Place(Of NumericUpDown)(GroupBox_IPS_Calibration, "Point 2 current (kA)", 0, 3, Places:=2)
 
         'IO map
         Dim Input_Items As String = "Off|Start 1|Start 2|Emergency stop|Pressure switch|No weld|Fault reset|Schedule select"

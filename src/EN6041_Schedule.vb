@@ -787,9 +787,9 @@ Partial Public Class EN6041
     '	IPS calibration display
     ' --------------------------------------------------------------------------------
     Public Sub IPSC_Set_Display()
-        ' The IPS calibration inputs (GroupBox11) are only for a schedule whose force monitor,
-        ' bit &H10 of word 22, is on.
-        GroupBox11.Enabled = (Schedule_data(Schedule_Number, 22) And &H10) <> 0
+        ' The IPS calibration inputs are only for a schedule whose force monitor, bit &H10 of word
+        ' 22, is on.
+        GroupBox_IPS_Calibration.Enabled = (Schedule_data(Schedule_Number, 22) And &H10) <> 0
     End Sub
 
 ' --------------------------------------------------------------------------------------------------------------------------------------------------

@@ -69,11 +69,11 @@ Public Class ScheduleTests
             Window.Schedule_data(6, 22) = &H10 Or &H200
             Window.NumericUpDown_Schedule_Number.Value = 5
             Assert.True(Window.CheckBox_Force_Pre_Limit.Checked)
-            Assert.False(Window.NumericUpDown_Force_Pre_Limit.Enabled Or Window.CheckBox_Force_Pre_Limit.Enabled Or Window.GroupBox11.Enabled)
+            Assert.False(Window.NumericUpDown_Force_Pre_Limit.Enabled Or Window.CheckBox_Force_Pre_Limit.Enabled Or Window.GroupBox_IPS_Calibration.Enabled)
             Window.NumericUpDown_Schedule_Number.Value = 6
-            Assert.True(Window.NumericUpDown_Force_Pre_Limit.Enabled And Window.NumericUpDown_PV_High.Enabled And Window.GroupBox11.Enabled)
+            Assert.True(Window.NumericUpDown_Force_Pre_Limit.Enabled And Window.NumericUpDown_PV_High.Enabled And Window.GroupBox_IPS_Calibration.Enabled)
             Window.NumericUpDown_Schedule_Number.Value = 5
-            Assert.False(Window.NumericUpDown_Force_Pre_Limit.Enabled Or Window.NumericUpDown_PV_High.Enabled Or Window.GroupBox11.Enabled)
+            Assert.False(Window.NumericUpDown_Force_Pre_Limit.Enabled Or Window.NumericUpDown_PV_High.Enabled Or Window.GroupBox_IPS_Calibration.Enabled)
             Assert.Equal(&H200, Window.Schedule_data(5, 22))
         End Using
     End Sub
