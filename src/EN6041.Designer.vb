@@ -56,6 +56,6 @@ Partial Class EN6041
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents NumericUpDown_Weld2_Heat As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents NumericUpDown_Weld2_time As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_Weld2_Time As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label18 As System.Windows.Forms.Label
 End Class

@@ -28,7 +28,7 @@ Partial Class EN6041
         NumericUpDown_Weld1_Current = Place(Of NumericUpDown)(TabPage_Schedule, "Weld 1 current (kA)", 0, 4, Places:=2)
         NumericUpDown_Cool1_Time = Place(Of NumericUpDown)(TabPage_Schedule, "Cool 1 (cycles)", 0, 5)
         NumericUpDown_Slope_Time = Place(Of NumericUpDown)(TabPage_Schedule, "Slope (cycles)", 0, 6)
-        NumericUpDown_Weld2_time = Place(Of NumericUpDown)(TabPage_Schedule, "Weld 2 (cycles)", 0, 7)
+        NumericUpDown_Weld2_Time = Place(Of NumericUpDown)(TabPage_Schedule, "Weld 2 (cycles)", 0, 7)
         NumericUpDown_Weld2_Heat = Place(Of NumericUpDown)(TabPage_Schedule, "Weld 2 heat (%)", 0, 8)
         NumericUpDown_Weld2_Current = Place(Of NumericUpDown)(TabPage_Schedule, "Weld 2 current (kA)", 0, 9, Places:=2)
         NumericUpDown_Cool2_Time = Place(Of NumericUpDown)(TabPage_Schedule, "Cool 2 (cycles)", 0, 10)
@@ -76,7 +76,7 @@ Partial Class EN6041
         CheckBox_Valve5 = Place(Of CheckBox)(TabPage_Schedule, "Valve 5", 3, 4)
         CheckBox_Valve6 = Place(Of CheckBox)(TabPage_Schedule, "Valve 6", 3, 5)
         CheckBox_Valve7 = Place(Of CheckBox)(TabPage_Schedule, "Valve 7", 3, 6)
-        CheckBox_valve8 = Place(Of CheckBox)(TabPage_Schedule, "Valve 8", 3, 7)
+        CheckBox_Valve8 = Place(Of CheckBox)(TabPage_Schedule, "Valve 8", 3, 7)
 
         'Event
         NumericUpDown_Event_Schedule = Place(Of NumericUpDown)(TabPage_Event, "Schedule", 0, 0, Maximum:=99)
@@ -158,7 +158,7 @@ Partial Class EN6041
         ComboBox_Analog_Input1_Unit = Place(Of ComboBox)(TabPage_Config, "Analog in 1 unit", 1, 1, Items:="0-10 V|4-20 mA")
         ComboBox_Analog_In2_Function = Place(Of ComboBox)(TabPage_Config, "Analog in 2", 1, 2, Items:="Off|Force|Current")
         ComboBox_Analog_Input2_Unit = Place(Of ComboBox)(TabPage_Config, "Analog in 2 unit", 1, 3, Items:="0-10 V|4-20 mA")
-        ComboBox_Analog_out1_Function = Place(Of ComboBox)(TabPage_Config, "Analog out 1", 1, 4, Items:="Off|Pressure|Current")
+        ComboBox_Analog_Out1_Function = Place(Of ComboBox)(TabPage_Config, "Analog out 1", 1, 4, Items:="Off|Pressure|Current")
         ComboBox_Analog_Output1_Unit = Place(Of ComboBox)(TabPage_Config, "Analog out 1 unit", 1, 5, Items:="0-10 V|4-20 mA")
         ComboBox_Analog_Out2_Function = Place(Of ComboBox)(TabPage_Config, "Analog out 2", 1, 6, Items:="Off|Pressure|Current")
         ComboBox_Analog_Output2_Unit = Place(Of ComboBox)(TabPage_Config, "Analog out 2 unit", 1, 7, Items:="0-10 V|4-20 mA")

@@ -7,7 +7,7 @@ Partial Class EN6041
     Friend WithEvents CheckBox_Valve6 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox_Valve5 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox_Valve4 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox_valve8 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Valve8 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox_Valve7 As System.Windows.Forms.CheckBox
     Friend WithEvents OvalShape_HW_Valve8 As Microsoft.VisualBasic.PowerPacks.OvalShape
     Friend WithEvents OvalShape_HW_Valve7 As Microsoft.VisualBasic.PowerPacks.OvalShape

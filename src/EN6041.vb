@@ -21,7 +21,7 @@ Partial Public Class EN6041
     Friend WithEvents ComboBox_Analog_In2_Function As System.Windows.Forms.ComboBox
     Friend WithEvents Label284 As System.Windows.Forms.Label
     Friend WithEvents ComboBox_Analog_Out2_Function As System.Windows.Forms.ComboBox
-    Friend WithEvents ComboBox_Analog_out1_Function As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Analog_Out1_Function As System.Windows.Forms.ComboBox
     Friend WithEvents Label287 As System.Windows.Forms.Label
     Friend WithEvents Label285 As System.Windows.Forms.Label
     Friend WithEvents Label205 As System.Windows.Forms.Label

@@ -90,7 +90,7 @@ Partial Public Class EN6041
         Load_Config_ComboBox(ComboBox_AVC_Mode, Config_Data(4), 4)
         Load_Config_ComboBox(ComboBox_Analog_In1_Function, Config_Data(5), 5)
         Load_Config_ComboBox(ComboBox_Analog_In2_Function, Config_Data(6), 6)
-        Load_Config_ComboBox(ComboBox_Analog_out1_Function, Config_Data(7), 7)
+        Load_Config_ComboBox(ComboBox_Analog_Out1_Function, Config_Data(7), 7)
         Load_Config_ComboBox(ComboBox_Analog_Out2_Function, Config_Data(8), 8)
         Load_Config_ComboBox(ComboBox_Analog_Input1_Unit, Config_Data(9), 9)
         Load_Config_ComboBox(ComboBox_Analog_Input2_Unit, Config_Data(10), 10)
@@ -176,8 +176,8 @@ Partial Public Class EN6041
     Private Sub ComboBox_Analog_In2_Function_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Analog_In2_Function.SelectedIndexChanged
         Save_Config_ComboBox(ComboBox_Analog_In2_Function, Config_Data(6), 6)
     End Sub
-    Private Sub ComboBox_Analog_out1_Function_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Analog_out1_Function.SelectedIndexChanged
-        Save_Config_ComboBox(ComboBox_Analog_out1_Function, Config_Data(7), 7)
+    Private Sub ComboBox_Analog_Out1_Function_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Analog_Out1_Function.SelectedIndexChanged
+        Save_Config_ComboBox(ComboBox_Analog_Out1_Function, Config_Data(7), 7)
     End Sub
     Private Sub ComboBox_Analog_Out2_Function_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_Analog_Out2_Function.SelectedIndexChanged
         Save_Config_ComboBox(ComboBox_Analog_Out2_Function, Config_Data(8), 8)

@@ -87,8 +87,8 @@ Partial Public Class EN6041
         End If
     End Sub
 
-    Private Sub CheckBox_Valve8_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_valve8.CheckedChanged
-        If CheckBox_valve8.Checked = True Then
+    Private Sub CheckBox_Valve8_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_Valve8.CheckedChanged
+        If CheckBox_Valve8.Checked = True Then
             Schedule_data(NumericUpDown_Schedule_Number.Value, 1) = Schedule_data(NumericUpDown_Schedule_Number.Value, 1) Or &H80
         Else
             Schedule_data(NumericUpDown_Schedule_Number.Value, 1) = Schedule_data(NumericUpDown_Schedule_Number.Value, 1) And &HFF7F
@@ -239,8 +239,8 @@ Partial Public Class EN6041
     ' --------------------------------------------------------------------------------
     ' Weld 2 Time
     ' --------------------------------------------------------------------------------
-    Private Sub NumericUpDown_Weld2_time_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown_Weld2_time.ValueChanged
-        Save_Schedule_NumericUpDown(NumericUpDown_Weld2_time, Schedule_data(NumericUpDown_Schedule_Number.Value, 13), 13)
+    Private Sub NumericUpDown_Weld2_Time_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown_Weld2_Time.ValueChanged
+        Save_Schedule_NumericUpDown(NumericUpDown_Weld2_Time, Schedule_data(NumericUpDown_Schedule_Number.Value, 13), 13)
     End Sub
 
     ' --------------------------------------------------------------------------------
@@ -714,7 +714,7 @@ Partial Public Class EN6041
         CheckBox_Valve5.Checked = (Schedule_data(Schedule_Number, 1) And &H10) <> 0
         CheckBox_Valve6.Checked = (Schedule_data(Schedule_Number, 1) And &H20) <> 0
         CheckBox_Valve7.Checked = (Schedule_data(Schedule_Number, 1) And &H40) <> 0
-        CheckBox_valve8.Checked = (Schedule_data(Schedule_Number, 1) And &H80) <> 0
+        CheckBox_Valve8.Checked = (Schedule_data(Schedule_Number, 1) And &H80) <> 0
         Load_Schedule_Force(NumericUpDown_PV_Pressure, Schedule_data(Schedule_Number, 2), 2)
         Load_Schedule_Force(NumericUpDown_PV_Trigger, Schedule_data(Schedule_Number, 3), 3)
         Load_Schedule_Force(NumericUpDown_PV_High, Schedule_data(Schedule_Number, 4), 4)
@@ -726,7 +726,7 @@ Partial Public Class EN6041
         Load_Schedule_Current(NumericUpDown_Weld1_Low, Schedule_data(Schedule_Number, 10), 10)
         Load_Schedule_NumericUpDown(NumericUpDown_Cool1_Time, Schedule_data(Schedule_Number, 11), 11)
         Load_Schedule_NumericUpDown(NumericUpDown_Slope_Time, Schedule_data(Schedule_Number, 12), 12)
-        Load_Schedule_NumericUpDown(NumericUpDown_Weld2_time, Schedule_data(Schedule_Number, 13), 13)
+        Load_Schedule_NumericUpDown(NumericUpDown_Weld2_Time, Schedule_data(Schedule_Number, 13), 13)
         Load_Schedule_NumericUpDown(NumericUpDown_Weld2_Heat, Schedule_data(Schedule_Number, 14), 14)
         Load_Schedule_Current(NumericUpDown_Weld2_Current, Schedule_data(Schedule_Number, 15), 15)
         Load_Schedule_Current(NumericUpDown_Weld2_High, Schedule_data(Schedule_Number, 16), 16)
