@@ -2,8 +2,8 @@ Partial Class EN6041
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Creates the window: TabControl1 with the pages that hold jobs, and on each page the
-    ''' controls that the code reads or handles.
+    ''' Creates the window: TabControl1 with its pages, and on each page the controls that the code
+    ''' reads or handles.
     ''' </summary>
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
